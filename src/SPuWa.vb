@@ -26,10 +26,9 @@ Public Class SPuWa
     End Sub
 
     Private Sub But_Run_Click(sender As Object, e As EventArgs) Handles But_Run.Click
-        Timer_System.Enabled = True
-
         SPuWu_S1.InitData.Save()
         SPuWu_S1.InitData.Show()
+        Timer_System.Enabled = True
     End Sub
 
     Private Sub SPuWa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
