@@ -23,10 +23,11 @@ Module SPuWu_S1
         Dim SPN As String
 
         Dim I As Short = 0
+        ReDim SerialPortNums(My.Computer.Ports.SerialPortNames.Count)
         For Each SPN In My.Computer.Ports.SerialPortNames
             I += 1
-            ' Slot 0 holds the port count; the port digits fill slots 1 onward.
-            SerialPortNums(I) = Microsoft.VisualBasic.Right(SPN, 1)
+            ' Slot 0 holds the port count; the port numbers that end the names fill slots 1 onward.
+            SerialPortNums(I) = Text.RegularExpressions.Regex.Match(SPN, "\d+$").Value
         Next
         SerialPortNums(0) = I
     End Sub

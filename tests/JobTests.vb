@@ -49,8 +49,9 @@ Public Class JobTests
 
     <Fact>
     Sub AutoConnectScansToTheScaleOpensItAndZeros()
+        ' The stand-in lists ten ports, the scale's numbered 13.
         Dim F = Connected()
-        Assert.Equal("COM03:", F.TB_Port.Text)
+        Assert.Equal("COM13:", F.TB_Port.Text)
         Assert.True(F.SerialPort1.IsOpen)
         Assert.Equal({"120000", "-80000"}, {F.TB_W1zero.Text, F.TB_W2zero.Text})
     End Sub
