@@ -42,7 +42,7 @@ Module SPuWu_S1
         SPuWa.SerialPort1.WriteBufferSize = 100
         SPuWa.SerialPort1.StopBits = IO.Ports.StopBits.One
 
-        Do
+        Do Until flag = True Or I >= SerialPortNums(0)
             I += 1
 
             SPuWa.SerialPort1.PortName = "COM" & Format(SerialPortNums(I), "")
@@ -78,7 +78,7 @@ Module SPuWu_S1
             Do
                 Application.DoEvents()
             Loop Until SPuWa.SerialPort1.IsOpen = False
-        Loop Until flag = True Or I >= SerialPortNums(0)
+        Loop
 
         If flag Then
             Return SerialPortNums(I)

@@ -54,6 +54,11 @@ Public Class JobTests
         Assert.Equal("COM13:", F.TB_Port.Text)
         Assert.True(F.SerialPort1.IsOpen)
         Assert.Equal({"120000", "-80000"}, {F.TB_W1zero.Text, F.TB_W2zero.Text})
+
+        ' With no port listed, the scan opens none and finds no scale.
+        SPuWu_S1.ClosePortToSPuWa(13)
+        SPuWu_S1.SerialPortNums = {0}
+        Assert.Equal(0, SPuWu_S1.PortIdentify())
     End Sub
 
     <Fact>
