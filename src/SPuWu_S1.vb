@@ -351,7 +351,8 @@ Module SPuWu_S1
             DistanceSupportToSupport = Val(SPuWa.TB_MechData_A2.Text)
             CalibrationWeight = Val(SPuWa.TB_MechData_CalWeight.Text)
             CalibrationTime = Val(SPuWa.TB_CalTime.Text)
-            SetZeroCycles = CalibrationTime * 10
+            ' At least one reading, so zeroing and calibrating never divide by 0.
+            SetZeroCycles = Math.Max(1, CalibrationTime * 10)
         End Sub
 
     End Class

@@ -68,6 +68,13 @@ Public Class JobTests
         F.But_SetZero.PerformClick()
         Assert.Equal({"158380", "-96484"}, {F.TB_W1zero.Text, F.TB_W2zero.Text})
         Assert.True(F.Timer_System.Enabled)
+
+        ' A Calibration Time of 0 s, saved by Run, still takes one reading.
+        F.TB_CalTime.Text = "0"
+        F.But_Run.PerformClick()
+        Weigh(0, 0)
+        F.But_SetZero.PerformClick()
+        Assert.Equal({"120000", "-80000"}, {F.TB_W1zero.Text, F.TB_W2zero.Text})
     End Sub
 
     <Fact>
