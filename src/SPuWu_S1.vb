@@ -129,14 +129,14 @@ Module SPuWu_S1
             Rstr = Rstr.Remove(0, Index + 1)
             Index = Rstr.IndexOf(",")
             Bef_GetWR.WR1 = Val(Rstr.Substring(0, Index))
-            ' The scale sends 24-bit two's-complement counts; anything above 8388608 (2^23) is
+            ' The scale sends 24-bit two's-complement counts; 8388608 (2^23) and above are
             ' negative, so 2^24 is subtracted, e.g. 16777215 becomes -1.
-            If Bef_GetWR.WR1 > 8388608 Then
+            If Bef_GetWR.WR1 >= 8388608 Then
                 Bef_GetWR.WR1 -= 16777216
             End If
             Rstr = Rstr.Remove(0, Index + 1)
             Bef_GetWR.WR2 = Val(Rstr)
-            If Bef_GetWR.WR2 > 8388608 Then
+            If Bef_GetWR.WR2 >= 8388608 Then
                 Bef_GetWR.WR2 -= 16777216
             End If
         End If
