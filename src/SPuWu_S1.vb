@@ -2,7 +2,6 @@ Imports System.IO.Ports
 
 Module SPuWu_S1
     Public SerialPortNums(9) As Short
-    Public i64SystemTimer1m As Long
     Public SerialPortNum As Short
     Public InitData As New Class_InitData
 
@@ -36,7 +35,6 @@ Module SPuWu_S1
         Dim I As Short
         Dim Key As Integer
         Dim flag As Boolean = False
-        Dim i64SystemTimerStart As Long
 
         SPuWa.SerialPort1.BaudRate = 57600
         SPuWa.SerialPort1.WriteBufferSize = 100
@@ -54,14 +52,12 @@ Module SPuWu_S1
             ' Two queries are sent; the reply to the first is read and discarded, and only a '>'
             ' (62) answering the second marks the scale's port.
             SPuWa.SerialPort1.Write("!?")
-            i64SystemTimerStart = i64SystemTimer1m
             Threading.Thread.Sleep(20)
             If SPuWa.SerialPort1.BytesToRead() >= 1 Then
                 Key = SPuWa.SerialPort1.ReadChar()
             End If
 
             SPuWa.SerialPort1.Write("!?")
-            i64SystemTimerStart = i64SystemTimer1m
             Threading.Thread.Sleep(20)
             If SPuWa.SerialPort1.BytesToRead() >= 1 Then
                 Key = SPuWa.SerialPort1.ReadChar()
