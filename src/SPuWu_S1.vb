@@ -43,7 +43,7 @@ Module SPuWu_S1
         Do Until flag = True Or I >= SerialPortNums(0)
             I += 1
 
-            SPuWa.SerialPort1.PortName = "COM" & Format(SerialPortNums(I), "")
+            SPuWa.SerialPort1.PortName = "COM" & SerialPortNums(I)
             SPuWa.SerialPort1.Open()
             Do
                 Application.DoEvents()
@@ -86,7 +86,7 @@ Module SPuWu_S1
 
     Function OpenPortToSPuWa(PortNum As Short) As Boolean
 
-        SPuWa.SerialPort1.PortName = "COM" & Format(PortNum, "")
+        SPuWa.SerialPort1.PortName = "COM" & PortNum
         SPuWa.SerialPort1.Open()
         Do
             Application.DoEvents()
