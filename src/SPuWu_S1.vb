@@ -187,7 +187,7 @@ Module SPuWu_S1
 
     Sub SPuWa_SetZero()
         Dim WRresult As Struc_WaageResult
-        Dim ButColor As New Color
+        Dim ButColor As Color
 
         ButColor = SPuWa.But_SetZero.BackColor
         SPuWa.But_SetZero.BackColor = System.Drawing.Color.MediumPurple
@@ -213,7 +213,7 @@ Module SPuWu_S1
     Sub SPuWa_Calibrate(Sensor As Short)
         Dim WRresult As Struc_WaageResult
         Dim WRCalibration As Struc_WaageResult
-        Dim ButColor As New Color
+        Dim ButColor As Color
 
         MessageBox.Show("Put Calibration Weight on Sensor")
 
